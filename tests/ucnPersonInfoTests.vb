@@ -35,6 +35,14 @@ Public Class ucnPersonInfoTests
         Application.DoEvents()
     End Sub
 
+    ' --- 生年月日に打ち込み、名前へ移って Leave を起こす
+    Private Sub TypeBirthAndLeave(ByVal typed As String)
+        Box("txtBirth").Focus()
+        Box("txtBirth").Text = typed
+        Box("txtName").Focus()
+        Application.DoEvents()
+    End Sub
+
     <Fact>
     Public Sub Panel_ShowsJapaneseLabelsAndSetsImeModesOnLoad()
         For Each label As String In {"Label2:名前", "Label3:ｶﾅ", "Label8:生年月日", "grpSex:性別", "s1:男性", "s2:女性", _
@@ -83,10 +91,7 @@ Public Class ucnPersonInfoTests
 
     <Fact>
     Public Sub LeavingBirth_TurnsTypedDateIntoEraText()
-        Box("txtBirth").Focus()
-        Box("txtBirth").Text = "2020/5/1"
-        Box("txtName").Focus()
-        Application.DoEvents()
+        TypeBirthAndLeave("2020/5/1")
         Assert.Equal("令和 02年05月01日", Box("txtBirth").Text)
     End Sub
 
@@ -158,10 +163,7 @@ Public Class ucnPersonInfoTests
             End Sub
         closer.Start()
         For Each typed As String In {"abc", ""}
-            Box("txtBirth").Focus()
-            Box("txtBirth").Text = typed
-            Box("txtName").Focus()
-            Application.DoEvents()
+            TypeBirthAndLeave(typed)
             Assert.Equal("", Box("txtBirth").Text)
         Next
         closer.Stop()
