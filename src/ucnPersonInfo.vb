@@ -18,15 +18,15 @@ Public Class ucnPersonInfo
             ' date leaves the previous text in place.
             If Len(Birthday) = 8 Then
                 If IsDate(Birthday) Then
-                    Me.txtBirth.Text = Me.WesternToJapaneseDate(CDate(Birthday.ToString), 1)
+                    Me.txtBirth.Text = Me.WesternToJapaneseDate(CDate(Birthday), 1)
                 ElseIf IsNumeric(Birthday) Then
-                    Dim mday As String = Birthday.ToString.Substring(0, 4) & "/" & Birthday.ToString.Substring(4, 2) & "/" & Birthday.ToString.Substring(6, 2)
+                    Dim mday As String = Birthday.Substring(0, 4) & "/" & Birthday.Substring(4, 2) & "/" & Birthday.Substring(6, 2)
                     If IsDate(mday) Then
-                        Me.txtBirth.Text = Me.WesternToJapaneseDate(CDate(mday.ToString), 1)
+                        Me.txtBirth.Text = Me.WesternToJapaneseDate(CDate(mday), 1)
                     End If
                 End If
             ElseIf IsDate(Birthday) Then
-                Me.txtBirth.Text = Me.WesternToJapaneseDate(CDate(Birthday.ToString), 1)
+                Me.txtBirth.Text = Me.WesternToJapaneseDate(CDate(Birthday), 1)
             End If
         Else
             Me.txtBirth.Text = ""
@@ -105,9 +105,9 @@ Public Class ucnPersonInfo
 
         ' Single quotes are doubled so each value sits inside a SQL string literal; a'b becomes
         ' 'a''b'.
-        FValue(0) = "'" + Me.txtName.Text.ToString.Replace("'", "''") + "'"
-        FValue(1) = "'" + Me.txtSpell.Text.ToString.Replace("'", "''") + "'"
-        Dim BirthDay As String = Me.txtBirth.Text.ToString
+        FValue(0) = "'" + Me.txtName.Text.Replace("'", "''") + "'"
+        FValue(1) = "'" + Me.txtSpell.Text.Replace("'", "''") + "'"
+        Dim BirthDay As String = Me.txtBirth.Text
         If Len(BirthDay) = 0 Then
             BirthDay = ""
         Else
@@ -121,12 +121,12 @@ Public Class ucnPersonInfo
         Else
             Sex = ""
         End If
-        FValue(3) = "'" + Sex.ToString + "'"
-        FValue(4) = "'" + Me.txtZipcode.Text.ToString.Replace("'", "''") + "'"
-        FValue(5) = "'" + Me.txtAdd1.Text.ToString.Replace("'", "''") + "'"
-        FValue(6) = "'" + Me.txtAdd2.Text.ToString.Replace("'", "''") + "'"
-        FValue(7) = "'" + Me.txtPhone1.Text.ToString.Replace("'", "''") + "'"
-        FValue(8) = "'" + Me.txtPhone2.Text.ToString.Replace("'", "''") + "'"
+        FValue(3) = "'" + Sex + "'"
+        FValue(4) = "'" + Me.txtZipcode.Text.Replace("'", "''") + "'"
+        FValue(5) = "'" + Me.txtAdd1.Text.Replace("'", "''") + "'"
+        FValue(6) = "'" + Me.txtAdd2.Text.Replace("'", "''") + "'"
+        FValue(7) = "'" + Me.txtPhone1.Text.Replace("'", "''") + "'"
+        FValue(8) = "'" + Me.txtPhone2.Text.Replace("'", "''") + "'"
 
         wkResultValue = New String() {FValue(0), FValue(1), FValue(2), FValue(3), FValue(4), _
                                       FValue(5), FValue(6), FValue(7), FValue(8)}
@@ -156,10 +156,10 @@ Public Class ucnPersonInfo
                 result = wkDate.ToString("gg yy年MM月dd日", ci)
             Case 2
                 '西暦取得（yyyy/mm/dd)
-                result = DateTime.Parse(wkDate).ToString("yyyy/MM/dd")
+                result = wkDate.ToString("yyyy/MM/dd")
             Case 3
                 '西暦取得（yyyymmdd)
-                result = DateTime.Parse(wkDate).ToString("yyyyMMdd")
+                result = wkDate.ToString("yyyyMMdd")
         End Select
 
         Return result
@@ -184,13 +184,13 @@ Public Class ucnPersonInfo
 
     Private Sub txtBirth_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBirth.Leave
         ' --- 入力チェック（書式）
-        If Me.txtBirth.Text.ToString = String.Empty Then
+        If Me.txtBirth.Text = String.Empty Then
             Exit Sub
         End If
 
         ' A value that is not a date is cleared, so txtBirth only ever holds empty or
         ' era-formatted text.
-        If Not IsDate(Me.txtBirth.Text.ToString) Then
+        If Not IsDate(Me.txtBirth.Text) Then
             ' --- 不正な値の場合
             MsgBox("入力された値は日付の書式に適合しません", vbOKOnly, "書式エラー")
             Me.txtBirth.Text = String.Empty
