@@ -101,8 +101,6 @@ Public Class ucnPersonInfo
     ''' </summary>
     Public Function getSQLInsert()
 
-        Dim wkResultValue() As String = {}
-
         ' Single quotes are doubled so each value sits inside a SQL string literal; a'b becomes
         ' 'a''b'.
         FValue(0) = "'" + Me.txtName.Text.Replace("'", "''") + "'"
@@ -128,12 +126,8 @@ Public Class ucnPersonInfo
         FValue(7) = "'" + Me.txtPhone1.Text.Replace("'", "''") + "'"
         FValue(8) = "'" + Me.txtPhone2.Text.Replace("'", "''") + "'"
 
-        wkResultValue = New String() {FValue(0), FValue(1), FValue(2), FValue(3), FValue(4), _
-                                      FValue(5), FValue(6), FValue(7), FValue(8)}
-
-        getSQLInsert = wkResultValue
-
-        Return getSQLInsert
+        Return New String() {FValue(0), FValue(1), FValue(2), FValue(3), FValue(4), _
+                             FValue(5), FValue(6), FValue(7), FValue(8)}
 
     End Function
 
